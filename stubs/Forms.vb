@@ -45,12 +45,12 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
             Dim childType As Type = Me.ParentForm.GetType().Assembly.GetType(Me.ChildForm, True)
             Using child As Form = CType(Activator.CreateInstance(childType), Form)
                 For Each item As BusinessObjectTranslationItem In Me.BusinessObjectTranslations
-                    Dim source As Object = FieldAfterDot(Me.ParentForm, item.SourceBusinessObject).GetValue(Me.ParentForm)
+                    Dim source As BusinessLayer = CType(FieldAfterDot(Me.ParentForm, item.SourceBusinessObject).GetValue(Me.ParentForm), BusinessLayer)
                     Dim destination As FieldInfo = FieldAfterDot(child, item.DestinationBusinessObject)
                     Dim own As BusinessLayer = CType(destination.GetValue(child), BusinessLayer)
                     destination.SetValue(child, source)
                     For Each editor As Infragistics.UltraTextEditor In own.BoundControls.ToArray()
-                        editor.BusinessObject = CType(source, BusinessLayer)
+                        editor.BusinessObject = source
                     Next
                 Next
                 Return child.ShowDialog(Me.ParentForm)
