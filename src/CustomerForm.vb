@@ -4,7 +4,7 @@ Imports MicroFour.StrataFrame.UI.Windows.Forms
 Public Class CustomerForm
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CustomerForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtCount.Text = Customer1.BoundControls.Count.ToString
     End Sub
 
